@@ -13,9 +13,13 @@ if ! which fastcgi-mono-server4 nginx llvm-rc pg_ctlcluster >/dev/null; then
 	DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-devel mono-fastcgi-server4 nginx llvm postgresql >/dev/null
 fi
 
+HOSTPID=/tmp/appadmin-fastcgi.pid
 stop_host() {
 	nginx -p "$ROOT/" -c host/nginx.conf -s stop 2>/dev/null || true
-	pkill -f fastcgi-mono-server4 || true
+	if [ -f $HOSTPID ]; then
+		kill "$(cat $HOSTPID)" 2>/dev/null || true
+		rm -f $HOSTPID
+	fi
 }
 stop_host
 
@@ -31,6 +35,7 @@ dotnet build src/App.vbproj -nologo -v q
 
 fastcgi-mono-server4 /applications=/:"$ROOT/src" /socket=tcp:127.0.0.1:9000 >/tmp/appadmin-fastcgi.log 2>&1 &
 HOST=$!
+echo $HOST >$HOSTPID
 trap stop_host EXIT
 nginx -p "$ROOT/" -c host/nginx.conf
 for i in $(seq 60); do
