@@ -9,7 +9,7 @@ Public Class ViewTests
 	<Fact>
 	Public Sub ShowsEachRecordWithItsValues()
 		Dim First As Integer = PutApplication("First application", 1, "logo one.png")
-		Dim Second As Integer = PutApplication("Second application", 0, DBNull.Value)
+		Dim Second As Integer = PutApplication("Second <application> & co", 0, DBNull.Value)
 		Dim Html As String = New Browser().GetPage(Page & "?ApplicationID=" & First)
 		Assert.Contains("<td class=""ewTableHeader"">Title (English)</td>", Html)
 		Assert.Contains("<div>" & First & "</div>", Html)
@@ -21,7 +21,7 @@ Public Class ViewTests
 		Assert.Contains("<a href=""ApplicationDetailsedit.aspx?ApplicationID=" & First & """>Edit</a>", Html)
 		Assert.DoesNotContain("ewMessage", Html)
 		Html = New Browser().GetPage(Page & "?ApplicationID=" & Second)
-		Assert.Contains("<div>Second application</div>", Html)
+		Assert.Contains("<div>Second &lt;application&gt; &amp; co</div>", Html)
 		Assert.Contains("<input type=""checkbox"" value=""0"" onclick", Html)
 		Assert.DoesNotContain("<img", Html)
 	End Sub

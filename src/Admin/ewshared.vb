@@ -358,7 +358,7 @@ Public Class cPage
 		Next
 	End Sub
 
-	' View values of the current row: dates as dates, an upload as its image linked to its file
+	' View values of the current row: dates as dates, an upload as its image linked to its file, text HTML-encoded
 	Public Sub RenderRow()
 		If Tbl.RowType <> EW_ROWTYPE_VIEW Then Return
 		For Each Fld As cField In Tbl.Fields
@@ -369,7 +369,7 @@ Public Class cPage
 				Fld.ViewValue = "<img src=""" & HttpUtility.HtmlAttributeEncode(Url) & """ alt="""" border=""0"" />"
 				Fld.LinkAttrs("href") = Url
 			Else
-				Fld.ViewValue = Convert.ToString(Fld.CurrentValue)
+				Fld.ViewValue = HttpUtility.HtmlEncode(Convert.ToString(Fld.CurrentValue))
 			End If
 		Next
 	End Sub
