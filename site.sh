@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Starts the Admin site on http://localhost:8080/: installs what is missing, starts PostgreSQL
-# with a fresh database, builds, and starts fastcgi-mono-server4 behind nginx.
+# with the database (a fresh one for the tests), builds, and starts fastcgi-mono-server4 behind nginx.
 #   ./site.sh start   serves the site until stopped (Ctrl+C)
 #   ./site.sh test    runs the tests against it, then stops it
 set -euo pipefail
@@ -24,12 +24,15 @@ stop_host() {
 stop_host
 
 pg_ctlcluster 15 main status >/dev/null || pg_ctlcluster 15 main start
-admin() { (cd / && runuser -u postgres -- psql -q -v ON_ERROR_STOP=1 -c "$1"); }
-admin "DROP DATABASE IF EXISTS appadmin WITH (FORCE)"
-admin "DROP ROLE IF EXISTS appadmin"
-admin "CREATE ROLE appadmin LOGIN PASSWORD 'appadmin'"
-admin "CREATE DATABASE appadmin OWNER appadmin"
-PGPASSWORD=appadmin psql -q -v ON_ERROR_STOP=1 -h localhost -U appadmin -d appadmin -f src/App_Data/schema.sql
+admin() { (cd / && runuser -u postgres -- psql -q -tA -v ON_ERROR_STOP=1 -c "$1"); }
+# A start keeps the database and its rows where there is one
+if [ "${1:-}" != start ] || [ -z "$(admin "SELECT 1 FROM pg_database WHERE datname = 'appadmin'")" ]; then
+	admin "DROP DATABASE IF EXISTS appadmin WITH (FORCE)"
+	admin "DROP ROLE IF EXISTS appadmin"
+	admin "CREATE ROLE appadmin LOGIN PASSWORD 'appadmin'"
+	admin "CREATE DATABASE appadmin OWNER appadmin"
+	PGPASSWORD=appadmin psql -q -v ON_ERROR_STOP=1 -h localhost -U appadmin -d appadmin -f src/App_Data/schema.sql
+fi
 
 dotnet build src/App.vbproj -nologo -v q
 
