@@ -442,9 +442,9 @@ Namespace ASP
                         If Cus_View_CompanyApplicationServices.CurrentAction <> "gridadd" Then
                             Cus_View_CompanyApplicationServices_list.LoadRowValues(Cus_View_CompanyApplicationServices_list.Recordset)
                         End If
-                        ' RowType must be set back to 1 before RenderRow on every row; otherwise
-                        ' the 6 from the setup call would still be in place for the first row.
-                        Cus_View_CompanyApplicationServices.RowType = 1
+                        ' RowType must be set back to EW_ROWTYPE_VIEW before RenderRow on every row;
+                        ' otherwise the 6 from the setup call would still be in place for the first row.
+                        Cus_View_CompanyApplicationServices.RowType = EW_ROWTYPE_VIEW
                         ' The hover, out and click handlers are added after ResetAttrs, so they
                         ' have to be set again on each row.
                         ew_SetAttr(Cus_View_CompanyApplicationServices.RowAttrs, New String(,) {{"onmouseover", "ew_MouseOver(event, this);"}, {"onmouseout", "ew_MouseOut(event, this);"}, {"onclick", "ew_Click(event, this);"}})
